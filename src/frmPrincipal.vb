@@ -190,14 +190,14 @@ Public Class frmPrincipal
         Dim nombreTipo As String
         For fila = 0 To filas - 1
             nombreFila = grid_impresora_zona.Rows(fila).Cells(0).Value.ToString
-            Dim consulta As String = "" & terminalProc & "'"
+            Dim consulta As String = "select r.nombre, r.codimpresora, t.codtipoimp from RELACION_TERMINALES_IMPRESORAS r left join TarifasImpresoras t on t.codimp = r.relacionZona and t.procdisco = r.procdisco where r.procdisco='" & terminalProc & "'"
             Dim rs As DataTableReader = conexionn.ConsultaBD_DataTableReader(consulta)
             While rs.Read
                 nombreImpresora = rs("nombre")
-                codigoimpresora = rs("")
-                codTipoImpresora = IIf(IsDBNull(rs("")), "0", rs(""))
+                codigoimpresora = rs("codimpresora")
+                codTipoImpresora = IIf(IsDBNull(rs("codtipoimp")), "0", rs("codtipoimp"))
                 If nombreFila = codigoimpresora And codTipoImpresora <> 0 Then
-                    Dim consultaTipo As String = "" & codTipoImpresora & ""
+                    Dim consultaTipo As String = "select nombre from tipo_impresora where codigo=" & codTipoImpresora & ""
                     Dim rsTipo As DataTableReader = conexionn.ConsultaBD_DataTableReader(consultaTipo)
                     If rsTipo.Read Then nombreTipo = rsTipo("nombre")
                     rsTipo.Close()
@@ -226,9 +226,9 @@ Public Class frmPrincipal
     ''' </summary>
     Public Function ObtenerTerminal() As String
         Dim retorno As String = ""
-        Dim rs As DataTableReader = conexionn.ConsultaBD_DataTableReader("" & proyecto & proceso & "'")
+        Dim rs As DataTableReader = conexionn.ConsultaBD_DataTableReader("select terminal from procesos where procdisco='" & proyecto & proceso & "'")
         ' Returns empty when no row is found or the value is null.
-        If rs.Read Then retorno = IIf(IsDBNull(rs("")), "", rs(""))
+        If rs.Read Then retorno = IIf(IsDBNull(rs("terminal")), "", rs("terminal"))
         rs.Close()
         Return retorno
     End Function
@@ -342,8 +342,8 @@ Public Class frmPrincipal
                                            " and procdisco = '" & terminalProc & "'")
                 End If
 
-                ' A printer not yet registered gets a new relation number and a row in RELACION
-                ' before its link is inserted. Only then is the type dialog shown.
+                ' A printer not yet registered is first asked its type, then gets a new relation
+                ' number and a row in RELACION_TERMINALES_IMPRESORAS before its link is inserted.
                 If Not ComprobarSiExiste(terminal) Then
                     ' Stays 2 when the dialog is closed without OK.
                     Dim tipo As Integer = 2
@@ -357,28 +357,28 @@ Public Class frmPrincipal
                     ' written into the TarifasImpresoras row below.
                     codImpresora = ObtenerNumeroRelacion()
                     sql = "" & codImpresora & ""
-                    sql = sql & "" & terminal & ""
-                    sql = sql & "" & terminal & ""
+                    sql = sql & ",'" & terminal & "'"
+                    sql = sql & ",'" & terminal & "'"
                     ' The column header is compared in upper case, so "Origen" and "ORIGEN" are
                     ' treated alike.
                     If impresora.ToUpper = "ORIGEN" Then
-                        sql &= ""
+                        sql &= ",'SI'"
                     Else
-                        sql &= ""
+                        sql &= ",'NO'"
                     End If
-                    sql = sql & "" & terminalProc & ""
+                    sql = sql & ",'" & terminalProc & "'"
                     If tipo = 1 Then
-                        sql &= ""
+                        sql &= ",'A4'"
                     Else
-                        sql &= ""
+                        sql &= ",'TICKET'"
                     End If
 
-                    conexionn.Insert_BD_Local("RELACION", sql, "", False, "")
+                    conexionn.Insert_BD_Local("RELACION_TERMINALES_IMPRESORAS", sql, "", False, "")
                 End If
 
                 sql = "" & codImpresora & ""
-                sql = sql & "" & codTipoImpresora & ""
-                sql = sql & "" & terminalProc & ""
+                sql = sql & "," & codTipoImpresora & ""
+                sql = sql & ",'" & terminalProc & "'"
 
                 conexionn.Insert_BD_Local("TarifasImpresoras", sql, "", False, "")
 
@@ -407,7 +407,7 @@ Public Class frmPrincipal
         Dim retorno As Boolean = False
         Dim sql As String
         ' Rows with relacionZona 6 never count as an existing registration.
-        sql = "select * from RELACION_TERMINALES_IMPRESORAS where relacionZona<> 6 and codimpresora=" & Replace(codImp, "'", "''") & " and relacionZona not In (select 6  from RELACION_TERMINALES_IMPRESORAS where relacionZona=6) and procdisco='" & terminalProc & "'"
+        sql = "select * from RELACION_TERMINALES_IMPRESORAS where relacionZona<> 6 and codimpresora='" & Replace(codImp, "'", "''") & "' and relacionZona not In (select 6  from RELACION_TERMINALES_IMPRESORAS where relacionZona=6) and procdisco='" & terminalProc & "'"
         Dim rs As DataTableReader = conexionn.ConsultaBD_DataTableReader(sql)
         If rs.Read Then
             retorno = True
@@ -482,7 +482,7 @@ Public Class frmPrincipal
             ' codimpresora 0 marks the origin-terminal row. Existing ones are deleted for every
             ' terminal before the new one is inserted, so only one remains.
             Dim cont As Integer = Me.conexionn.GrabacionBD("DELETE * FROM RELACION_TERMINALES_IMPRESORAS where codimpresora=0")
-            Dim cont2 As Integer = Me.conexionn.GrabacionBD("INSERT INTO RELACION_TERMINALES_IMPRESORAS(codimpresora,relacionZona,procdisco) Values(0,'" & Replace(txtnombre.Text, "'", "''") & "')")
+            Dim cont2 As Integer = Me.conexionn.GrabacionBD("INSERT INTO RELACION_TERMINALES_IMPRESORAS(codimpresora,relacionZona,procdisco) Values(0,0,'" & Replace(txtnombre.Text, "'", "''") & "')")
             Me.Close()
         Else
             Dim mensaje As MsgBoxResult = MsgBox("El nombre de la impresora es obligatorio", MsgBoxStyle.Exclamation, "Información")

@@ -1,0 +1,40 @@
+' Stand-in for System.Data.OleDb.OleDbConnection: Mono has no OleDb and Jet runs on Windows alone,
+' so the file named by Data Source= in the Jet connection string is opened as a SQLite database
+' (Mono.Data.Sqlite).
+Imports Mono.Data.Sqlite
+
+Namespace Global.System.Data.OleDb
+
+    Public Class OleDbConnection
+        Private ReadOnly sqlite As SqliteConnection
+        Private ReadOnly _dataSource As String
+
+        Public Sub New(ByVal connectionString As String)
+            Dim partes As New Common.DbConnectionStringBuilder()
+            partes.ConnectionString = connectionString
+            _dataSource = partes("Data Source")
+            sqlite = New SqliteConnection("Data Source=" & _dataSource)
+        End Sub
+
+        Public ReadOnly Property DataSource As String
+            Get
+                Return _dataSource
+            End Get
+        End Property
+
+        Public Sub Open()
+            sqlite.Open()
+        End Sub
+
+        Public Sub Close()
+            sqlite.Close()
+        End Sub
+
+        ''' <summary>A command for the SQL text; Jet's "DELETE * FROM" runs as "DELETE FROM".</summary>
+        Friend Function Comando(ByVal sql As String) As SqliteCommand
+            Return New SqliteCommand(Text.RegularExpressions.Regex.Replace(sql, "^\s*DELETE\s+\*\s+FROM\b", "DELETE FROM",
+                                     Text.RegularExpressions.RegexOptions.IgnoreCase), sqlite)
+        End Function
+    End Class
+
+End Namespace
