@@ -7,20 +7,15 @@ Namespace Global.System.Data.OleDb
 
     Public Class OleDbConnection
         Private ReadOnly sqlite As SqliteConnection
-        Private ReadOnly _dataSource As String
 
         Public Sub New(ByVal connectionString As String)
             Dim partes As New Common.DbConnectionStringBuilder()
             partes.ConnectionString = connectionString
-            _dataSource = partes("Data Source")
-            sqlite = New SqliteConnection("Data Source=" & _dataSource)
+            DataSource = partes("Data Source")
+            sqlite = New SqliteConnection("Data Source=" & DataSource)
         End Sub
 
         Public ReadOnly Property DataSource As String
-            Get
-                Return _dataSource
-            End Get
-        End Property
 
         Public Sub Open()
             sqlite.Open()
