@@ -287,13 +287,14 @@ Public Class frmPrincipal
     End Sub
 
     ''' <summary>
-    ''' Clicking a cell toggles the link between the row's printer and the column's type for this
-    ''' terminal. An existing link is deleted; otherwise the type is first taken from any other
-    ''' printer on this terminal and then linked to this one.
+    ''' Clicking a cell of a type column toggles the link between the row's printer and the column's
+    ''' type for this terminal; the printer name column links nothing. An existing link is deleted;
+    ''' otherwise the type is first taken from any other printer on this terminal and then linked to
+    ''' this one.
     ''' </summary>
     Private Sub grid_impresora_zona_Click(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grid_impresora_zona.CellClick
 
-        If e.RowIndex > -1 Then
+        If e.RowIndex > -1 And e.ColumnIndex > 0 Then
             Dim terminal As String
             Dim impresora As String
             Dim sql As String = ""
@@ -357,8 +358,8 @@ Public Class frmPrincipal
                     ' written into the TarifasImpresoras row below.
                     codImpresora = ObtenerNumeroRelacion()
                     sql = "" & codImpresora & ""
-                    sql = sql & ",'" & terminal & "'"
-                    sql = sql & ",'" & terminal & "'"
+                    sql = sql & ",'" & Replace(terminal, "'", "''") & "'"
+                    sql = sql & ",'" & Replace(terminal, "'", "''") & "'"
                     ' The column header is compared in upper case, so "Origen" and "ORIGEN" are
                     ' treated alike.
                     If impresora.ToUpper = "ORIGEN" Then

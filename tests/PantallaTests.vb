@@ -115,6 +115,8 @@ Public Class PantallaTests
         Dim ruta = Crear(Temporal("baja.mdb"),
             "insert into RELACION_TERMINALES_IMPRESORAS values(1,'Barra','Barra','NO','T1','TICKET'); insert into TarifasImpresoras values(1,1,'T1');")
         Dim pantalla = Abrir(ruta)
+        ' The printer name column is no type: clicking it links nothing.
+        PulsarCelda(pantalla, "Barra", 0)
         PulsarCelda(pantalla, "Barra", 1)
         Assert.Equal("", Consultar(ruta, "select * from TarifasImpresoras"))
         Assert.False(Marcada(pantalla, "Barra", 1))
