@@ -169,7 +169,7 @@ Public Class frmPrincipal
         If accion = "" Then
             For Each i As String In PrinterSettings.InstalledPrinters
                 With Me.grid_impresora_zona.Rows
-                    Dim j As Integer = .Add(New Object() {i.ToString})
+                    .Add(New Object() {i})
                 End With
             Next
         End If
@@ -256,7 +256,7 @@ Public Class frmPrincipal
         Dim id As Integer = 0, cont As Integer = 0
 
         Dim Sql As String = "Select nombre,codigo from tipo_impresora where activo='SI' order by codigo"
-        Dim col = grid_impresora_zona.Columns.Add(id, Nombre_impresora)
+        grid_impresora_zona.Columns.Add(id, Nombre_impresora)
 
         Dim rs As DataTableReader = conexionn.ConsultaBD_DataTableReader(Sql)
 
@@ -267,7 +267,7 @@ Public Class frmPrincipal
             Else
                 Nombre_impresora = rs("nombre")
                 id = rs("codigo")
-                Dim col1 = grid_impresora_zona.Columns.Add(id, Nombre_impresora)
+                grid_impresora_zona.Columns.Add(id, Nombre_impresora)
                 cont = cont + 1
             End If
         End While
@@ -450,7 +450,7 @@ Public Class frmPrincipal
     ''' </summary>
     Private Sub btnEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
 
-        Dim cont As Integer = conexionn.GrabacionBD("DELETE * FROM RELACION_TERMINALES_IMPRESORAS where procdisco='" & terminalProc & "'")
+        conexionn.GrabacionBD("DELETE * FROM RELACION_TERMINALES_IMPRESORAS where procdisco='" & terminalProc & "'")
         conexionn.GrabacionBD("DELETE * FROM IMPRESORA_RELACION_ZONA_IMPRESORA where procdisco='" & terminalProc & "'")
 
         lblConfirmacion.Text = "Se han eliminado todas las relaciones" & terminalProc & ""
@@ -482,11 +482,11 @@ Public Class frmPrincipal
         If txtnombre.Text.Length > 2 Then
             ' codimpresora 0 marks the origin-terminal row. Existing ones are deleted for every
             ' terminal before the new one is inserted, so only one remains.
-            Dim cont As Integer = Me.conexionn.GrabacionBD("DELETE * FROM RELACION_TERMINALES_IMPRESORAS where codimpresora=0")
-            Dim cont2 As Integer = Me.conexionn.GrabacionBD("INSERT INTO RELACION_TERMINALES_IMPRESORAS(codimpresora,relacionZona,procdisco) Values(0,0,'" & Replace(txtnombre.Text, "'", "''") & "')")
+            Me.conexionn.GrabacionBD("DELETE * FROM RELACION_TERMINALES_IMPRESORAS where codimpresora=0")
+            Me.conexionn.GrabacionBD("INSERT INTO RELACION_TERMINALES_IMPRESORAS(codimpresora,relacionZona,procdisco) Values(0,0,'" & Replace(txtnombre.Text, "'", "''") & "')")
             Me.Close()
         Else
-            Dim mensaje As MsgBoxResult = MsgBox("El nombre de la impresora es obligatorio", MsgBoxStyle.Exclamation, "Información")
+            MsgBox("El nombre de la impresora es obligatorio", MsgBoxStyle.Exclamation, "Información")
 
         End If
     End Sub
@@ -622,7 +622,7 @@ Public Class frmPrincipal
                 End If
 
             Catch ex As Exception
-                Dim resultado As DialogResult = System.Windows.Forms.MessageBox.Show("Error al seleccionar la Base de Datos SQL Server 2000: " & ex.Message)
+                System.Windows.Forms.MessageBox.Show("Error al seleccionar la Base de Datos SQL Server 2000: " & ex.Message)
             End Try
         Else
 
