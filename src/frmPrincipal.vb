@@ -463,7 +463,7 @@ Public Class frmPrincipal
         Return
     End Sub
 
-    Private Sub PictureBox2_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelFondo.Paint
+    Private Sub PanelFondo_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelFondo.Paint
 
     End Sub
 
