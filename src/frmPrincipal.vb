@@ -62,7 +62,7 @@ Public Class frmPrincipal
     Dim altoInicial As Double
 
     Dim nombreBD As String
-    Dim colorragPadre, colorFondoBarras As Color
+    Dim colorLetraPadre, colorFondoBarras As Color
 
     '**************************conexiones************
     Dim CN As OleDbConnection
@@ -556,7 +556,7 @@ Public Class frmPrincipal
 
         Call TraducirControles()
 
-        Me.colorragPadre = Colorear.Obtenercolorletra
+        Me.colorLetraPadre = Colorear.Obtenercolorletra
         Me.color_padre = Colorear.ObtenerColorPadre
         Me.color_hijo = Colorear.ObtenercolorHijo
 
